@@ -1,0 +1,74 @@
+Imports Microsoft.Win32
+Public Class Form1
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.TopMost = True
+    End Sub
+
+    ''' <summary>
+    ''' Every matching process in the list triggers its own kill and message, so two running copies
+    ''' give two messages.
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim a As New Process
+        Dim list() As Process
+        Dim processes As Process
+        list = Process.GetProcesses
+        For Each processes In list
+            ' ProcessName carries no ".exe" suffix, so names are matched without it.
+            If processes.ProcessName = "Jalritra'sHydraVir" Then
+                Process.GetProcessesByName("Jalritra'sHydraVir")(0).Kill()
+                MessageBox.Show("Task killed, now click the Delete Registry Key button!")
+            End If
+            If processes.ProcessName = "XieshisHydraVir" Then
+                Process.GetProcessesByName("XieshisHydraVir")(0).Kill()
+                MessageBox.Show("Task killed, now click the Delete Registry Key button!")
+            End If
+            If processes.ProcessName = "XieshisHydraVir(1)" Then
+                Process.GetProcessesByName("XieshisHydraVir(1)")(0).Kill()
+                MessageBox.Show("Task killed, now click the Delete Registry Key button!")
+            End If
+            If processes.ProcessName = "Jalritra'sHydraVir(1)" Then
+                Process.GetProcessesByName("Jalritra'sHydraVir(1)")(0).Kill()
+                MessageBox.Show("Task killed, now click the Delete Registry Key button!")
+            End If
+        Next
+
+
+    End Sub
+
+    Private Sub Registrykey_Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Dim Regkey As RegistryKey
+        Dim Regkey1 As RegistryKey
+        Dim Regkey2 As RegistryKey
+        ' OpenSubKey returns Nothing when the key is absent. The exception DeleteValue then raises
+        ' is caught below, as is the one it raises for a missing value, so each try stands alone.
+        Regkey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\System\", True)
+        Try
+            Dim Regkey3 As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\System", True)
+            Regkey.DeleteValue("DisableTaskMgr", True)
+            Regkey3.Close()
+        Catch
+
+        End Try
+
+        Regkey1 = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run\", True)
+        Try
+            Dim Regkey4 As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+            Regkey1.DeleteValue("Jalritra'sHydraVir", True)
+            Regkey4.Close()
+        Catch
+
+        End Try
+        Regkey2 = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run\", True)
+        Try
+            Dim Regkey5 As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+            Regkey2.DeleteValue("XieshisHydraVir", True)
+            Regkey5.Close()
+        Catch
+
+        End Try
+        ' Shown whether or not any value was deleted, since every failure above is swallowed.
+        MessageBox.Show("Registry Removed, if you have already done the first step, the virus is removed!")
+    End Sub
+End Class

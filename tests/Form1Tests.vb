@@ -1,5 +1,24 @@
 Public Class Form1Tests
 
+    ''' <summary>Clicks a button of the shown form, closing each message box the click opens; returns how many opened.</summary>
+    Private Shared Function ClickCountingMessages(form As Form, buttonName As String) As Integer
+        Dim boxes As New List(Of Form)
+        Using timer As New Timer With {.Interval = 50}
+            AddHandler timer.Tick,
+                Sub()
+                    For Each box As Form In Application.OpenForms.Cast(Of Form).ToList()
+                        If box IsNot form AndAlso Not boxes.Contains(box) Then
+                            boxes.Add(box)
+                            box.Close()
+                        End If
+                    Next
+                End Sub
+            timer.Start()
+            CType(form.Controls(buttonName), Button).PerformClick()
+        End Using
+        Return boxes.Count
+    End Function
+
     <Fact>
     Public Sub StartOpensForm1OnTopWithItsButtons()
         Using form As New HydraRemoval.Form1
@@ -7,6 +26,59 @@ Public Class Form1Tests
             Assert.True(form.TopMost)
             Assert.Equal("Kill task", form.Controls("Button1").Text)
             Assert.Equal("Remove Registry Key", form.Controls("Button2").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub KillTaskKillsEachListedProcessWithItsMessage()
+        Dim folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+        Dim started As New List(Of Process)
+        Try
+            For Each name In {"Jalritra'sHydraVir", "XieshisHydraVir(1)", "OtherProgram"}
+                File.Copy("/bin/sleep", Path.Combine(folder, name))
+                started.Add(Process.Start(Path.Combine(folder, name), "600"))
+            Next
+            Using form As New HydraRemoval.Form1
+                form.Show()
+                Assert.Equal(2, ClickCountingMessages(form, "Button1"))
+                Assert.True(started(0).WaitForExit(5000))
+                Assert.True(started(1).WaitForExit(5000))
+                Assert.False(started(2).HasExited)
+                Assert.Equal(0, ClickCountingMessages(form, "Button1"))
+            End Using
+        Finally
+            For Each survivor In started.Where(Function(p) Not p.HasExited)
+                survivor.Kill()
+            Next
+            Directory.Delete(folder, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RemoveRegistryKeyDeletesTheListedValuesAndAlwaysShowsItsMessage()
+        ' Mono keeps one copy of a key's values for each spelling of its path, so these are Form1.vb's spellings.
+        Using policies = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\System\"),
+              run = Registry.CurrentUser.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run\")
+            Try
+                policies.SetValue("DisableTaskMgr", 1)
+                run.SetValue("Jalritra'sHydraVir", "hydra")
+                run.SetValue("XieshisHydraVir", "hydra")
+                policies.SetValue("HydraRemovalTestOther", 1)
+                run.SetValue("HydraRemovalTestOther", "other")
+                Using form As New HydraRemoval.Form1
+                    form.Show()
+                    Assert.Equal(1, ClickCountingMessages(form, "Button2"))
+                    Assert.Null(policies.GetValue("DisableTaskMgr"))
+                    Assert.Null(run.GetValue("Jalritra'sHydraVir"))
+                    Assert.Null(run.GetValue("XieshisHydraVir"))
+                    Assert.NotNull(policies.GetValue("HydraRemovalTestOther"))
+                    Assert.NotNull(run.GetValue("HydraRemovalTestOther"))
+                    Assert.Equal(1, ClickCountingMessages(form, "Button2"))
+                End Using
+            Finally
+                policies.DeleteValue("HydraRemovalTestOther", False)
+                run.DeleteValue("HydraRemovalTestOther", False)
+            End Try
         End Using
     End Sub
 

@@ -35,8 +35,9 @@ Public Class Form1Tests
         Dim started As New List(Of Process)
         Try
             For Each name In {"Jalritra'sHydraVir", "XieshisHydraVir(1)", "OtherProgram"}
-                File.Copy("/bin/sleep", Path.Combine(folder, name))
-                started.Add(Process.Start(Path.Combine(folder, name), "600"))
+                Dim program = Path.Combine(folder, name)
+                File.Copy("/bin/sleep", program)
+                started.Add(Process.Start(program, "600"))
             Next
             Using form As New HydraRemoval.Form1
                 form.Show()

@@ -15,23 +15,27 @@ Public Class Form1
         Dim processes As Process
         list = Process.GetProcesses
         For Each processes In list
-            ' ProcessName carries no ".exe" suffix, so names are matched without it.
-            If processes.ProcessName = "Jalritra'sHydraVir" Then
-                Process.GetProcessesByName("Jalritra'sHydraVir")(0).Kill()
-                MessageBox.Show("Task killed, now click the Delete Registry Key button!")
-            End If
-            If processes.ProcessName = "XieshisHydraVir" Then
-                Process.GetProcessesByName("XieshisHydraVir")(0).Kill()
-                MessageBox.Show("Task killed, now click the Delete Registry Key button!")
-            End If
-            If processes.ProcessName = "XieshisHydraVir(1)" Then
-                Process.GetProcessesByName("XieshisHydraVir(1)")(0).Kill()
-                MessageBox.Show("Task killed, now click the Delete Registry Key button!")
-            End If
-            If processes.ProcessName = "Jalritra'sHydraVir(1)" Then
-                Process.GetProcessesByName("Jalritra'sHydraVir(1)")(0).Kill()
-                MessageBox.Show("Task killed, now click the Delete Registry Key button!")
-            End If
+            Try
+                ' ProcessName carries no ".exe" suffix, so names are matched without it.
+                If processes.ProcessName = "Jalritra'sHydraVir" Then
+                    processes.Kill()
+                    MessageBox.Show("Task killed, now click the Delete Registry Key button!")
+                End If
+                If processes.ProcessName = "XieshisHydraVir" Then
+                    processes.Kill()
+                    MessageBox.Show("Task killed, now click the Delete Registry Key button!")
+                End If
+                If processes.ProcessName = "XieshisHydraVir(1)" Then
+                    processes.Kill()
+                    MessageBox.Show("Task killed, now click the Delete Registry Key button!")
+                End If
+                If processes.ProcessName = "Jalritra'sHydraVir(1)" Then
+                    processes.Kill()
+                    MessageBox.Show("Task killed, now click the Delete Registry Key button!")
+                End If
+            Catch ex As InvalidOperationException
+                ' The process exited after the list was taken, so there is nothing left to kill.
+            End Try
         Next
 
 

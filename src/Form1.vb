@@ -49,29 +49,32 @@ Public Class Form1
         ' is caught below, as is the one it raises for a missing value, so each try stands alone.
         Regkey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\System\", True)
         Try
-            Dim Regkey3 As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\System", True)
-            Regkey.DeleteValue("DisableTaskMgr", True)
-            Regkey3.Close()
+            Using Regkey3 As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\System", True)
+                Regkey.DeleteValue("DisableTaskMgr", True)
+            End Using
         Catch
 
         End Try
+        Regkey?.Close()
 
         Regkey1 = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run\", True)
         Try
-            Dim Regkey4 As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
-            Regkey1.DeleteValue("Jalritra'sHydraVir", True)
-            Regkey4.Close()
+            Using Regkey4 As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+                Regkey1.DeleteValue("Jalritra'sHydraVir", True)
+            End Using
         Catch
 
         End Try
+        Regkey1?.Close()
         Regkey2 = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run\", True)
         Try
-            Dim Regkey5 As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
-            Regkey2.DeleteValue("XieshisHydraVir", True)
-            Regkey5.Close()
+            Using Regkey5 As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+                Regkey2.DeleteValue("XieshisHydraVir", True)
+            End Using
         Catch
 
         End Try
+        Regkey2?.Close()
         ' Shown whether or not any value was deleted, since every failure above is swallowed.
         MessageBox.Show("Registry Removed, if you have already done the first step, the virus is removed!")
     End Sub

@@ -71,25 +71,28 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub RemoveRegistryKeyDeletesTheListedValuesAndAlwaysShowsItsMessage()
-        ' Mono keeps one copy of a key's values for each spelling of its path, so these are Form1.vb's spellings.
-        Using policies = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\System\"),
-              run = Registry.CurrentUser.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run\")
+        Dim policiesPath = "Software\Microsoft\Windows\CurrentVersion\Policies\System"
+        Dim runPath = "SOFTWARE\Microsoft\Windows\CurrentVersion\Run"
+        Using policies = Registry.CurrentUser.CreateSubKey(policiesPath), run = Registry.CurrentUser.CreateSubKey(runPath)
+            policies.SetValue("DisableTaskMgr", 1)
+            run.SetValue("Jalritra'sHydraVir", "hydra")
+            run.SetValue("XieshisHydraVir", "hydra")
+            policies.SetValue("HydraRemovalTestOther", 1)
+            run.SetValue("HydraRemovalTestOther", "other")
+        End Using
+        Using form As New HydraRemoval.Form1
+            form.Show()
+            Assert.Equal(1, ClickCountingMessages(form, "Button2"))
+            Assert.Equal(1, ClickCountingMessages(form, "Button2"))
+        End Using
+        ' Opened only now: under Mono a key left open reads empty once another key on its path is closed.
+        Using policies = Registry.CurrentUser.OpenSubKey(policiesPath, True), run = Registry.CurrentUser.OpenSubKey(runPath, True)
             Try
-                policies.SetValue("DisableTaskMgr", 1)
-                run.SetValue("Jalritra'sHydraVir", "hydra")
-                run.SetValue("XieshisHydraVir", "hydra")
-                policies.SetValue("HydraRemovalTestOther", 1)
-                run.SetValue("HydraRemovalTestOther", "other")
-                Using form As New HydraRemoval.Form1
-                    form.Show()
-                    Assert.Equal(1, ClickCountingMessages(form, "Button2"))
-                    Assert.Null(policies.GetValue("DisableTaskMgr"))
-                    Assert.Null(run.GetValue("Jalritra'sHydraVir"))
-                    Assert.Null(run.GetValue("XieshisHydraVir"))
-                    Assert.NotNull(policies.GetValue("HydraRemovalTestOther"))
-                    Assert.NotNull(run.GetValue("HydraRemovalTestOther"))
-                    Assert.Equal(1, ClickCountingMessages(form, "Button2"))
-                End Using
+                Assert.Null(policies.GetValue("DisableTaskMgr"))
+                Assert.Null(run.GetValue("Jalritra'sHydraVir"))
+                Assert.Null(run.GetValue("XieshisHydraVir"))
+                Assert.NotNull(policies.GetValue("HydraRemovalTestOther"))
+                Assert.NotNull(run.GetValue("HydraRemovalTestOther"))
             Finally
                 policies.DeleteValue("HydraRemovalTestOther", False)
                 run.DeleteValue("HydraRemovalTestOther", False)

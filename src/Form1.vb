@@ -10,7 +10,6 @@ Public Class Form1
     ''' give two messages.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim a As New Process
         Dim list() As Process
         Dim processes As Process
         list = Process.GetProcesses

@@ -11,25 +11,25 @@ Public Class Form1
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim list() As Process
-        Dim processes As Process
+        Dim runningProcess As Process
         list = Process.GetProcesses
-        For Each processes In list
+        For Each runningProcess In list
             Try
                 ' ProcessName carries no ".exe" suffix, so names are matched without it.
-                If processes.ProcessName = "Jalritra'sHydraVir" Then
-                    processes.Kill()
+                If runningProcess.ProcessName = "Jalritra'sHydraVir" Then
+                    runningProcess.Kill()
                     MessageBox.Show("Task killed, now click the Delete Registry Key button!")
                 End If
-                If processes.ProcessName = "XieshisHydraVir" Then
-                    processes.Kill()
+                If runningProcess.ProcessName = "XieshisHydraVir" Then
+                    runningProcess.Kill()
                     MessageBox.Show("Task killed, now click the Delete Registry Key button!")
                 End If
-                If processes.ProcessName = "XieshisHydraVir(1)" Then
-                    processes.Kill()
+                If runningProcess.ProcessName = "XieshisHydraVir(1)" Then
+                    runningProcess.Kill()
                     MessageBox.Show("Task killed, now click the Delete Registry Key button!")
                 End If
-                If processes.ProcessName = "Jalritra'sHydraVir(1)" Then
-                    processes.Kill()
+                If runningProcess.ProcessName = "Jalritra'sHydraVir(1)" Then
+                    runningProcess.Kill()
                     MessageBox.Show("Task killed, now click the Delete Registry Key button!")
                 End If
             Catch ex As InvalidOperationException

@@ -40,7 +40,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Registrykey_Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim Regkey As RegistryKey
         Dim Regkey1 As RegistryKey
         Dim Regkey2 As RegistryKey
